@@ -688,7 +688,7 @@ Public Class Form1
     Private Sub UpdateScoreWithPoint()
         'プラス記号
         Dim numSc() As Integer
-        Dim zero As Boolean = True
+        Dim zero As Boolean = False
         Dim j As Integer = 0
         UpdateScore()
 
@@ -697,8 +697,8 @@ Public Class Form1
         j += 1
 
         numSc = DivideNumber5(clearPoint)
-        ' zero starts True, so all four lower digits are drawn, leading zeros included: a
-        ' clearPoint of 14 shows as +0014. The ten-thousands digit is not shown.
+        ' zero turns True at the first non-zero digit, so leading zeros are left out: a
+        ' clearPoint of 14 shows as +14. The ten-thousands digit is not shown.
         For i As Integer = 1 To 4
             If ((zero = False) AndAlso numSc(i) <> 0) Then zero = True
             If (zero) Then
