@@ -1,0 +1,7 @@
+'
+' 表示スタイル（ボードの左右）
+'
+Public Enum UserStyle
+    Right
+    Left
+End Enum
