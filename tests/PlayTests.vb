@@ -98,7 +98,7 @@ Public Class PlayTests
     Public Sub GameOverRaisesHighScoreAndEnterStartsAgain()
         Using f As Form1 = Play()
             SetPair(f, 1, 2)
-            SetBoard(f, 8, 3, 13, 4, 18, 3, 23, 4, 28, 3, 26, 1)
+            SetBoard(f, 8, 3, 13, 4, 18, 3, 23, 4, 28, 3, 27, 1)
             Press(f, Keys.Down)
             Settle(f)
             Dim message As PictureBox = Box(f, "pctMessage")
