@@ -1504,7 +1504,7 @@ Public Class Form1
     Public Shared Function GetAppPath()
 
         Return System.IO.Path.GetDirectoryName( _
-            System.Reflection.Assembly.GetExecutingAssembly().FullName)
+            System.Reflection.Assembly.GetExecutingAssembly().Location)
     End Function
 
     ' バッククリック
@@ -1521,10 +1521,10 @@ Public Class Form1
     ' サウンド再生
     '
     Private Sub PlaySG(ByVal no As SoundNo)
-        Const SG_DOWN As String = "D:\User\pro\TeTunaGo\same\wave\kon.wav"
-        Const SG_ROCK As String = "D:\User\pro\TeTunaGo\same\wave\kurun.wav"
-        Const SG_CLEAR As String = "D:\User\pro\TeTunaGo\same\wave\wanapon.wav"
-        Const SG_OVER As String = "D:\User\pro\TeTunaGo\same\wave\kwanwvwav"
+        Dim SG_DOWN As String = System.IO.Path.Combine(GetAppPath(), "wave", "kon.wav")
+        Dim SG_ROCK As String = System.IO.Path.Combine(GetAppPath(), "wave", "kurun.wav")
+        Dim SG_CLEAR As String = System.IO.Path.Combine(GetAppPath(), "wave", "wanapon.wav")
+        Dim SG_OVER As String = System.IO.Path.Combine(GetAppPath(), "wave", "kwanwvwav")
         Dim soundFile As String
         ' Nothing plays unless MenuItem6 is checked.
         If (MenuItem6.Checked = False) Then Exit Sub
