@@ -1521,10 +1521,10 @@ Public Class Form1
     ' サウンド再生
     '
     Private Sub PlaySG(ByVal no As SoundNo)
-        Dim SG_DOWN As String = System.IO.Path.Combine(GetAppPath(), "wave", "kon.wav")
-        Dim SG_ROCK As String = System.IO.Path.Combine(GetAppPath(), "wave", "kurun.wav")
-        Dim SG_CLEAR As String = System.IO.Path.Combine(GetAppPath(), "wave", "wanapon.wav")
-        Dim SG_OVER As String = System.IO.Path.Combine(GetAppPath(), "wave", "kwanwvwav")
+        Const SG_DOWN As String = "kon.wav"
+        Const SG_ROCK As String = "kurun.wav"
+        Const SG_CLEAR As String = "wanapon.wav"
+        Const SG_OVER As String = "kwanwvwav"
         Dim soundFile As String
         ' Nothing plays unless MenuItem6 is checked.
         If (MenuItem6.Checked = False) Then Exit Sub
@@ -1541,7 +1541,7 @@ Public Class Form1
                 Exit Sub
         End Select
 
-        Dim snd As New Sound(soundFile)
+        Dim snd As New Sound(System.IO.Path.Combine(GetAppPath(), "wave", soundFile))
         snd.Play()
     End Sub
 
