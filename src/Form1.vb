@@ -334,8 +334,8 @@ Public Class Form1
             posY = posBaY
             j = 0
             ' Cells are placed row by row, so index = row * 5 + column; cell 7 is row 1, column 2.
-            ' The Mod 5 and + 5 steps in MoveLeft, MoveRight, MoveDown and FallDown rely on this
-            ' order.
+            ' The Mod MaxBaX and + MaxBaX steps in MoveLeft, MoveRight, MoveDown and FallDown rely on
+            ' this order.
             For i = 1 To MaxBaY
                 posX = posBaX
                 Dim k As Integer
@@ -826,7 +826,7 @@ Public Class Form1
     Private Sub MakeTable()
         Dim k As Integer = pctCards.Length - 1
         'ハナテンテーブルのクリア（全部空へ）
-        For i As Integer = 0 To 29
+        For i As Integer = 0 To MaxBa - 1
             pctBa(i).Tag = (-1)
             pctBa(i).Image = pctCards(k).Image
         Next
@@ -1079,7 +1079,7 @@ Public Class Form1
             markBa(i) = 0
         Next
         markCount = 0
-        For i As Integer = 0 To 29 Step MaxBaX
+        For i As Integer = 0 To MaxBa - 1 Step MaxBaX
             For j As Integer = 0 To MaxBaX - 1
                 cardCur = CType(pctBa(i + j).Tag, Integer)
                 '右端は右隣なし
@@ -1366,7 +1366,7 @@ Public Class Form1
     Private Function MoveLeft(ByVal no As Integer)
         Dim rtn1 As Integer = 0
 
-        If (no Mod 5 <> 0) Then
+        If (no Mod MaxBaX <> 0) Then
             'まだ左にすすめる
             Dim ct As Integer = CType(pctBa(no - 1).Tag, Integer)
             If (ct < 0) Then
@@ -1384,7 +1384,7 @@ Public Class Form1
     Private Function MoveRight(ByVal no As Integer)
         Dim rtn1 As Integer = 0
 
-        If (no Mod 5 <> 4) Then
+        If (no Mod MaxBaX <> MaxBaX - 1) Then
             'まだ右にすすめる
             Dim ct As Integer = CType(pctBa(no + 1).Tag, Integer)
             If (ct < 0) Then
@@ -1402,10 +1402,10 @@ Public Class Form1
         Dim rtn1 As Integer = 0
 
         ' Cells 25-29 are the bottom row and cannot move down.
-        If (no < 25) Then
-            Dim ct As Integer = CType(pctBa(no + 5).Tag, Integer)
+        If (no < MaxBa - MaxBaX) Then
+            Dim ct As Integer = CType(pctBa(no + MaxBaX).Tag, Integer)
             If (ct < 0) Then
-                rtn1 = 5
+                rtn1 = MaxBaX
             End If
         End If
         Return rtn1
