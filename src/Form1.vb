@@ -357,14 +357,14 @@ Public Class Form1
                 End If
                 posY = pctBa01.Location.Y
                 '二列目以降を目立たなくする
-                TextBox1.Location = New Point(posX, CInt(pctBa(5).Location.Y + sizeBox))
-                TextBox1.Width = CInt(sizeBox * 2)
+                TextBox1.Location = New Point(posX, pctBa(5).Location.Y + sizeBox)
+                TextBox1.Width = sizeBox * 2
             Else
                 '縦
                 If (frmStyle = UserStyle.Left) Then
-                    posX = CInt(pctBa01.Location.X + sizeBox)
+                    posX = pctBa01.Location.X + sizeBox
                 Else
-                    posX = CInt(pctBa01.Location.X + sizeBox * 2)
+                    posX = pctBa01.Location.X + sizeBox * 2
                 End If
                 posY = CInt(pctBa01.Location.Y - sizeBox * 1.25)
             End If
@@ -374,7 +374,7 @@ Public Class Form1
             pctNext1.Visible = True
             pctCursor1.Width = sizeBox
             pctCursor1.Height = sizeBox
-            posX = CInt(posX + sizeBox)
+            posX = posX + sizeBox
             pctNext2.Width = sizeBox
             pctNext2.Height = sizeBox
             pctNext2.Location = New Point(posX, posY)
@@ -385,23 +385,23 @@ Public Class Form1
             '画面下部分のスコア
             '縦、左と一段下げる
             If (dispStyle = ClsDisplaySize.Style.Horizontal) Then
-                posX = CInt(posX - sizeBox)
-                posY = CInt(posY + sizeBox)
+                posX = posX - sizeBox
+                posY = posY + sizeBox
             Else
                 '縦
                 If (frmStyle = UserStyle.Left) Then
-                    posX = CInt(pctBa01.Location.X + sizeBox * 3)
+                    posX = pctBa01.Location.X + sizeBox * 3
                 Else
-                    posX = CInt(pctBa01.Location.X + sizeBox * 4)
+                    posX = pctBa01.Location.X + sizeBox * 4
                 End If
                 posY = CInt(pctBa01.Location.Y - sizeBox * 4 / 3)
             End If
-            pctScore.Width = CInt(sizeBox * 2)
+            pctScore.Width = sizeBox * 2
             pctScore.Height = CInt(sizeBox / 2)
             pctScore.Location = New Point(posX, posY)
             'スコア数字
             posX = CInt(posX + sizeBox * 3 / 8)
-            posY = CInt(pctScore.Location.Y + pctScore.Height)
+            posY = pctScore.Location.Y + pctScore.Height
             For i = 0 To 4
                 pctNumSc(i).Width = CInt(sizeBox / 4)
                 pctNumSc(i).Height = CInt(sizeBox / 2)
@@ -412,37 +412,37 @@ Public Class Form1
                 pctNumAdd(i).Height = CInt(sizeBox / 2)
                 pctNumAdd(i).Location = New Point(CInt(posX + sizeBox / 8), CInt(posY + sizeBox / 4))
 
-                posX = CInt(posX + pctNumSc(i).Width)
+                posX = posX + pctNumSc(i).Width
             Next
 
             'ハイスコア
             '縦、左と一段下げる
             If (dispStyle = ClsDisplaySize.Style.Horizontal) Then
                 posX = pctScore.Location.X
-                posY = CInt(pctScore.Location.Y + pctScore.Height * 2)
+                posY = pctScore.Location.Y + pctScore.Height * 2
             Else
                 '縦
                 If (frmStyle = UserStyle.Left) Then
-                    posX = CInt(pctBa01.Location.X - sizeBox)
+                    posX = pctBa01.Location.X - sizeBox
                 Else
                     posX = pctBa01.Location.X
                 End If
                 posY = CInt(pctBa01.Location.Y - sizeBox * 4 / 3)
             End If
-            pctHiScore.Width = CInt(sizeBox * 2)
+            pctHiScore.Width = sizeBox * 2
             pctHiScore.Height = CInt(sizeBox / 2)
             pctHiScore.Location = New Point(posX, posY)
             'HiScore数字
             posX = CInt(posX + sizeBox * 3 / 8)
-            posY = CInt(posY + pctHiScore.Height)
+            posY = posY + pctHiScore.Height
             For i = 0 To 4
                 pctNumHs(i).Width = CInt(sizeBox / 4)
                 pctNumHs(i).Height = CInt(sizeBox / 2)
                 pctNumHs(i).Location = New Point(posX, posY)
-                posX = CInt(posX + pctNumHs(i).Width)
+                posX = posX + pctNumHs(i).Width
             Next
             'message
-            pctMessage.Width = CInt(sizeBox * 2)
+            pctMessage.Width = sizeBox * 2
             pctMessage.Height = CInt(sizeBox / 2)
             ' Centres the message over the 5 by 6 board.
             pctMessage.Location = New Point(CInt(pctBa01.Location.X + (sizeBox * 5 - pctMessage.Width) / 2), _
@@ -461,7 +461,7 @@ Public Class Form1
                 End If
 
             End If
-            posY = CInt(pctBa(pctBa.Length - 1).Location.Y - sizeBox)
+            posY = pctBa(pctBa.Length - 1).Location.Y - sizeBox
             pctArrowLt.Width = sizeBox
             pctArrowLt.Height = sizeBox
             pctArrowLt.Location = New Point(posX, posY)
@@ -469,26 +469,26 @@ Public Class Form1
             ' below Up, forming a cross. Vertical layout: Up, Right, Left and Down stacked top to
             ' bottom, one box apart.
             If (dispStyle = ClsDisplaySize.Style.Horizontal) Then
-                posX = CInt(posX + sizeBox)
+                posX = posX + sizeBox
             Else
-                posY = CInt(posY - sizeBox)
+                posY = posY - sizeBox
             End If
             pctArrowRt.Width = sizeBox
             pctArrowRt.Height = sizeBox
             pctArrowRt.Location = New Point(posX, posY)
             If (dispStyle = ClsDisplaySize.Style.Horizontal) Then
-                posY = CInt(posY - sizeBox)
+                posY = posY - sizeBox
                 posX = CInt(posX - (sizeBox / 2))
             Else
-                posY = CInt(posY - sizeBox)
+                posY = posY - sizeBox
             End If
             pctArrowUp.Width = sizeBox
             pctArrowUp.Height = sizeBox
             pctArrowUp.Location = New Point(posX, posY)
             If (dispStyle = ClsDisplaySize.Style.Horizontal) Then
-                posY = CInt(posY + sizeBox * 2)
+                posY = posY + sizeBox * 2
             Else
-                posY = CInt(posY + sizeBox * 3)
+                posY = posY + sizeBox * 3
             End If
 
             pctArrowDn.Width = sizeBox
@@ -957,7 +957,7 @@ Public Class Form1
         ' step runs once, on the tick it reaches 0 or below, then waits until it is set again.
         ' Example: 500 runs on the fifth tick, 2000 on the 20th, 10 on the next tick.
         If (timDelete <= 0) Then Exit Sub
-        timDelete = timDelete - CInt(Timer1.Interval)
+        timDelete = timDelete - Timer1.Interval
         If (timDelete > 0) Then Exit Sub
 
         Select Case gameState
@@ -1465,8 +1465,8 @@ Public Class Form1
         px = CInt(pctArrow(no).Location.X - sizeBox / 3 / 2)
         py = CInt(pctArrow(no).Location.Y - sizeBox / 3 / 2)
         pctArrow(no).Location = New Point(px, py)
-        pctArrow(no).Width = CInt(sizeBox)
-        pctArrow(no).Height = CInt(sizeBox)
+        pctArrow(no).Width = sizeBox
+        pctArrow(no).Height = sizeBox
     End Sub
 
     ' カーソルとロケーション
