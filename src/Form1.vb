@@ -295,7 +295,6 @@ Public Class Form1
             dispSize.Check(x, y)
             x = dispSize.Width
             y = dispSize.Height
-            Dim zoom As Integer = dispSize.Zoom
             Dim dispStyle As ClsDisplaySize.Style = dispSize.Type
             '画面サイズの変更がトリガー
             If (frmWidth = x AndAlso frmHeight = y AndAlso frmStyleBak = frmStyle) Then
@@ -307,8 +306,7 @@ Public Class Form1
             frmStyleBak = frmStyle
 
             '決め値からサイズ計算
-            sizeBox = 32 * zoom
-            Dim marginSize As Integer = 5 * zoom
+            sizeBox = 32 * dispSize.Zoom
 
             'バックの場所決定
             posBaX = CInt((x - (sizeBox * 6.5)) / 2)
@@ -543,7 +541,7 @@ Public Class Form1
             End If
         Next
 
-        DebugOut2(txt.ToString())
+        DebugOut2(txt)
         DebugOut2(" end ")
 
         '次のカードをセットする
@@ -824,11 +822,10 @@ Public Class Form1
     ' （主に押されたキーで動く）
     ' 
     Private Sub MakeTable()
-        Dim k As Integer = pctCards.Length - 1
         'ハナテンテーブルのクリア（全部空へ）
         For i As Integer = 0 To MaxBa - 1
             pctBa(i).Tag = (-1)
-            pctBa(i).Image = pctCards(k).Image
+            pctBa(i).Image = pctCards(MaxNumber).Image
         Next
     End Sub
 
@@ -1568,11 +1565,9 @@ Public Class Form1
         ' first, and 5 stays 0. Example: 1234 gives 0,1,2,3,4 and 123456 gives 2,3,4,5,6. Slot 0
         ' is laid out leftmost.
         Dim aryNum(5) As Integer
-        Dim num As Integer
         Dim num2 As Integer
         Dim loop1 As Integer
 
-        num = n
         For loop1 = 4 To 0 Step -1
             If (n = 0) Then
                 aryNum(loop1) = 0
