@@ -1573,7 +1573,7 @@ Public Class Form1
                 aryNum(loop1) = 0
             Else
                 num2 = CInt(Int(n / 10))
-                aryNum(loop1) = n - num2 * MaxNumber
+                aryNum(loop1) = n - num2 * 10
                 If (aryNum(loop1) > 9 Or aryNum(loop1) < 0) Then MsgBox(n.ToString() & "," & num2.ToString() & "," & aryNum(loop1).ToString())
                 n = num2
             End If
