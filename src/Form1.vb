@@ -1043,17 +1043,17 @@ Public Class Form1
         Dim fall As Boolean = False
         Dim cardCur As Integer
         Dim cardNext As Integer
-        Dim nextbaBou As Integer
+        Dim nextBa As Integer
 
         ' Rows 0-4 are scanned top to bottom, and each card moves into an empty cell directly
         ' below it.
         For i As Integer = 0 To MaxBa - 6
-            nextbaBou = i + MaxBaX
+            nextBa = i + MaxBaX
             cardCur = CType(pctBa(i).Tag, Integer)
-            cardNext = CType(pctBa(nextbaBou).Tag, Integer)
+            cardNext = CType(pctBa(nextBa).Tag, Integer)
             If (cardCur >= 0) AndAlso (cardNext < 0) Then
-                pctBa(nextbaBou).Tag = cardCur
-                pctBa(nextbaBou).Image = pctBa(i).Image
+                pctBa(nextBa).Tag = cardCur
+                pctBa(nextBa).Image = pctBa(i).Image
                 pctBa(i).Tag = (-1)
                 pctBa(i).Image = pctCards(MaxNumber).Image
                 fall = True
@@ -1519,7 +1519,7 @@ Public Class Form1
     '
     Private Sub PlaySG(ByVal no As SoundNo)
         Const SG_DOWN As String = "kon.wav"
-        Const SG_ROCK As String = "kurun.wav"
+        Const SG_ROLE As String = "kurun.wav"
         Const SG_CLEAR As String = "wanapon.wav"
         Const SG_OVER As String = "kwanwvwav"
         Dim soundFile As String
@@ -1529,7 +1529,7 @@ Public Class Form1
             Case SoundNo.Down
                 soundFile = SG_DOWN
             Case SoundNo.Role
-                soundFile = SG_ROCK
+                soundFile = SG_ROLE
             Case SoundNo.Over
                 soundFile = SG_OVER
             Case SoundNo.Clear
